@@ -8,8 +8,17 @@ Public Class Form1
             Exit Sub
         End If
 
+        ' A file that does not exist or cannot be opened is reported instead of ending the program.
+        Dim leitor As TextFieldParser
+        Try
+            leitor = New TextFieldParser(txtArquivoCSV.Text)
+        Catch ex As Exception
+            MessageBox.Show("Não foi possível abrir o arquivo: " & ex.Message)
+            Exit Sub
+        End Try
+
         'preparar arquivo para leitura
-        Using leitor As New TextFieldParser(txtArquivoCSV.Text)
+        Using leitor
             leitor.TextFieldType = FieldType.Delimited
             leitor.SetDelimiters(",")
             leitor.CommentTokens = New String() {"#"}
@@ -27,8 +36,8 @@ Public Class Form1
                 Try
                     Dim linhaLida As String() = leitor.ReadFields()
                     For Each campo In linhaLida
-                        ' Fields are appended with no separator between them.
-                        txtDados.Text &= String.Concat(campo)
+                        ' Each field is followed by a tab, so the fields stay apart.
+                        txtDados.Text &= String.Concat(campo, vbTab)
                     Next
                     txtDados.Text &= vbCrLf
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException

@@ -39,14 +39,19 @@ Public Class TestesForm1
         Dim mensagens As Integer
         Dim dados As String = LerLinhas({"Nome,Cidade", "# comentario", """Silva, Ana"",Recife", "Joao,Natal"}, mensagens)
 
-        Assert.Equal("Silva, AnaRecife" & vbCrLf & "JoaoNatal" & vbCrLf, dados)
+        Assert.Equal("Silva, Ana" & vbTab & "Recife" & vbTab & vbCrLf & "Joao" & vbTab & "Natal" & vbTab & vbCrLf, dados)
         Assert.Equal(0, mensagens)
     End Sub
 
     <Fact>
-    Public Sub LerCSV_CaminhoVazioAvisaENaoLeNada()
+    Public Sub LerCSV_CaminhoVazioOuArquivoInexistenteAvisaENaoLeNada()
         Dim mensagens As Integer
         Dim dados As String = LerArquivo("", mensagens)
+
+        Assert.Equal(1, mensagens)
+        Assert.Equal("", dados)
+
+        dados = LerArquivo(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv"), mensagens)
 
         Assert.Equal(1, mensagens)
         Assert.Equal("", dados)
@@ -58,7 +63,7 @@ Public Class TestesForm1
         Dim dados As String = LerLinhas({"Nome,Cidade", "Ana,Recife", """x""y,1", "Joao,Natal"}, mensagens)
 
         Assert.Equal(1, mensagens)
-        Assert.Equal("AnaRecife" & vbCrLf & "JoaoNatal" & vbCrLf, dados)
+        Assert.Equal("Ana" & vbTab & "Recife" & vbTab & vbCrLf & "Joao" & vbTab & "Natal" & vbTab & vbCrLf, dados)
     End Sub
 
     <Fact>
